@@ -484,6 +484,7 @@ Public Class Form1
         CheckBox8.Checked = False
         CheckBox9.Checked = True
         CheckBox10.Checked = True
+        CheckBox11.Checked = True
         CheckBox13.Checked = True
         CheckBox14.Checked = True
         CheckBox15.Checked = True
