@@ -927,37 +927,128 @@ Public Class Form1
 
         End If
 
-        ' For the QP and JPEG quality lists, only the default value is mapped back. Missing or 10
-        ' selects row 1, while any other stored value, such as 21, leaves ListBox2 with no
-        ' selection even though its handler can write that value.
+        ' The QP and JPEG quality lists map back the same way. Missing or 10 selects row 1, and
+        ' any other listed value, such as 21, selects its row of ListBox2.
         Dim H264minQP = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Policies\VMware, Inc.\VMware Blast\Config", "H264minQP", Nothing)
         If H264minQP Is Nothing Or H264minQP = 10 Then
             ListBox2.SelectedIndex = 1
+        ElseIf H264minQP = 1 Then
+            ListBox2.SelectedIndex = 0
+        ElseIf H264minQP = 21 Then
+            ListBox2.SelectedIndex = 2
+        ElseIf H264minQP = 25 Then
+            ListBox2.SelectedIndex = 3
+        ElseIf H264minQP = 31 Then
+            ListBox2.SelectedIndex = 4
+        ElseIf H264minQP = 33 Then
+            ListBox2.SelectedIndex = 5
+        ElseIf H264minQP = 36 Then
+            ListBox2.SelectedIndex = 6
+        ElseIf H264minQP = 39 Then
+            ListBox2.SelectedIndex = 7
+        ElseIf H264minQP = 41 Then
+            ListBox2.SelectedIndex = 8
+        ElseIf H264minQP = 45 Then
+            ListBox2.SelectedIndex = 9
+        ElseIf H264minQP = 51 Then
+            ListBox2.SelectedIndex = 10
 
         End If
 
-        ' Missing or 36 selects row 6. Any other H264maxQP leaves ListBox3 unselected.
+        ' Missing or 36 selects row 6, and any other listed H264maxQP selects its row of ListBox3.
         Dim H264maxQP = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Policies\VMware, Inc.\VMware Blast\Config", "H264maxQP", Nothing)
         If H264maxQP Is Nothing Or H264maxQP = 36 Then
             ListBox3.SelectedIndex = 6
+        ElseIf H264maxQP = 1 Then
+            ListBox3.SelectedIndex = 0
+        ElseIf H264maxQP = 10 Then
+            ListBox3.SelectedIndex = 1
+        ElseIf H264maxQP = 21 Then
+            ListBox3.SelectedIndex = 2
+        ElseIf H264maxQP = 25 Then
+            ListBox3.SelectedIndex = 3
+        ElseIf H264maxQP = 31 Then
+            ListBox3.SelectedIndex = 4
+        ElseIf H264maxQP = 33 Then
+            ListBox3.SelectedIndex = 5
+        ElseIf H264maxQP = 39 Then
+            ListBox3.SelectedIndex = 7
+        ElseIf H264maxQP = 41 Then
+            ListBox3.SelectedIndex = 8
+        ElseIf H264maxQP = 45 Then
+            ListBox3.SelectedIndex = 9
+        ElseIf H264maxQP = 51 Then
+            ListBox3.SelectedIndex = 10
 
         End If
         Dim BlastCodecMinQp = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Policies\VMware, Inc.\VMware Blast\Config", "BlastCodecMinQp", Nothing)
-        ' Missing or 0 selects row 0. A stored value from 1 to 8 leaves ListBox5 unselected.
+        ' Missing or 0 selects row 0. A stored value from 1 to 8 selects the row of that number.
         If BlastCodecMinQp Is Nothing Or BlastCodecMinQp = 0 Then
             ListBox5.SelectedIndex = 0
+        ElseIf BlastCodecMinQp = 1 Then
+            ListBox5.SelectedIndex = 1
+        ElseIf BlastCodecMinQp = 2 Then
+            ListBox5.SelectedIndex = 2
+        ElseIf BlastCodecMinQp = 3 Then
+            ListBox5.SelectedIndex = 3
+        ElseIf BlastCodecMinQp = 4 Then
+            ListBox5.SelectedIndex = 4
+        ElseIf BlastCodecMinQp = 5 Then
+            ListBox5.SelectedIndex = 5
+        ElseIf BlastCodecMinQp = 6 Then
+            ListBox5.SelectedIndex = 6
+        ElseIf BlastCodecMinQp = 7 Then
+            ListBox5.SelectedIndex = 7
+        ElseIf BlastCodecMinQp = 8 Then
+            ListBox5.SelectedIndex = 8
         End If
 
         Dim BlastCodecMaxQp = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Policies\VMware, Inc.\VMware Blast\Config", "BlastCodecMaxQp", Nothing)
-        ' Missing or 0 selects row 0 of ListBox4. Other stored values are not shown.
+        ' Missing or 0 selects row 0 of ListBox4, and 1 to 8 select the row of that number.
         If BlastCodecMaxQp Is Nothing Or BlastCodecMaxQp = 0 Then
             ListBox4.SelectedIndex = 0
+        ElseIf BlastCodecMaxQp = 1 Then
+            ListBox4.SelectedIndex = 1
+        ElseIf BlastCodecMaxQp = 2 Then
+            ListBox4.SelectedIndex = 2
+        ElseIf BlastCodecMaxQp = 3 Then
+            ListBox4.SelectedIndex = 3
+        ElseIf BlastCodecMaxQp = 4 Then
+            ListBox4.SelectedIndex = 4
+        ElseIf BlastCodecMaxQp = 5 Then
+            ListBox4.SelectedIndex = 5
+        ElseIf BlastCodecMaxQp = 6 Then
+            ListBox4.SelectedIndex = 6
+        ElseIf BlastCodecMaxQp = 7 Then
+            ListBox4.SelectedIndex = 7
+        ElseIf BlastCodecMaxQp = 8 Then
+            ListBox4.SelectedIndex = 8
         End If
 
         Dim JpegQualityLow = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Policies\VMware, Inc.\VMware Blast\Config", "JpegQualityLow", Nothing)
         ' Missing or 25 selects row 8, the default row of the Low list.
         If JpegQualityLow Is Nothing Or JpegQualityLow = 25 Then
             ListBox9.SelectedIndex = 8
+        ElseIf JpegQualityLow = 100 Then
+            ListBox9.SelectedIndex = 0
+        ElseIf JpegQualityLow = 90 Then
+            ListBox9.SelectedIndex = 1
+        ElseIf JpegQualityLow = 80 Then
+            ListBox9.SelectedIndex = 2
+        ElseIf JpegQualityLow = 70 Then
+            ListBox9.SelectedIndex = 3
+        ElseIf JpegQualityLow = 60 Then
+            ListBox9.SelectedIndex = 4
+        ElseIf JpegQualityLow = 50 Then
+            ListBox9.SelectedIndex = 5
+        ElseIf JpegQualityLow = 40 Then
+            ListBox9.SelectedIndex = 6
+        ElseIf JpegQualityLow = 30 Then
+            ListBox9.SelectedIndex = 7
+        ElseIf JpegQualityLow = 20 Then
+            ListBox9.SelectedIndex = 9
+        ElseIf JpegQualityLow = 10 Then
+            ListBox9.SelectedIndex = 10
         End If
 
         Dim JpegQualityMid = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Policies\VMware, Inc.\VMware Blast\Config", "JpegQualityMid", Nothing)
@@ -965,12 +1056,50 @@ Public Class Form1
         ' means 30.
         If JpegQualityMid Is Nothing Or JpegQualityMid = 35 Then
             ListBox8.SelectedIndex = 7
+        ElseIf JpegQualityMid = 100 Then
+            ListBox8.SelectedIndex = 0
+        ElseIf JpegQualityMid = 90 Then
+            ListBox8.SelectedIndex = 1
+        ElseIf JpegQualityMid = 80 Then
+            ListBox8.SelectedIndex = 2
+        ElseIf JpegQualityMid = 70 Then
+            ListBox8.SelectedIndex = 3
+        ElseIf JpegQualityMid = 60 Then
+            ListBox8.SelectedIndex = 4
+        ElseIf JpegQualityMid = 50 Then
+            ListBox8.SelectedIndex = 5
+        ElseIf JpegQualityMid = 40 Then
+            ListBox8.SelectedIndex = 6
+        ElseIf JpegQualityMid = 30 Then
+            ListBox8.SelectedIndex = 8
+        ElseIf JpegQualityMid = 20 Then
+            ListBox8.SelectedIndex = 9
+        ElseIf JpegQualityMid = 10 Then
+            ListBox8.SelectedIndex = 10
         End If
 
         Dim JpegQualityHigh = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Policies\VMware, Inc.\VMware Blast\Config", "JpegQualityHigh", Nothing)
         ' Missing or 90 selects row 1 of the ten-row High list.
         If JpegQualityHigh Is Nothing Or JpegQualityHigh = 90 Then
             ListBox10.SelectedIndex = 1
+        ElseIf JpegQualityHigh = 100 Then
+            ListBox10.SelectedIndex = 0
+        ElseIf JpegQualityHigh = 80 Then
+            ListBox10.SelectedIndex = 2
+        ElseIf JpegQualityHigh = 70 Then
+            ListBox10.SelectedIndex = 3
+        ElseIf JpegQualityHigh = 60 Then
+            ListBox10.SelectedIndex = 4
+        ElseIf JpegQualityHigh = 50 Then
+            ListBox10.SelectedIndex = 5
+        ElseIf JpegQualityHigh = 40 Then
+            ListBox10.SelectedIndex = 6
+        ElseIf JpegQualityHigh = 30 Then
+            ListBox10.SelectedIndex = 7
+        ElseIf JpegQualityHigh = 20 Then
+            ListBox10.SelectedIndex = 8
+        ElseIf JpegQualityHigh = 10 Then
+            ListBox10.SelectedIndex = 9
         End If
 
     End Sub
