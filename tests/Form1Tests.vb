@@ -93,7 +93,9 @@ Public Class Form1Tests
     Sub Job1_TheExeOpensTheTitledWindowWithItsArt()
         Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "QuariLor.exe")
         Dim before = TitledWindows()
-        Using app = Process.Start(New ProcessStartInfo("mono", """" & exe & """") With {.UseShellExecute = False})
+        Dim start As New ProcessStartInfo("mono", """" & exe & """") With {.UseShellExecute = False}
+        start.EnvironmentVariables("MONO_REGISTRY_PATH") = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Using app = Process.Start(start)
             Try
                 Assert.True(WaitFor(Function() TitledWindows().Except(before).Any(), 60))
             Finally
