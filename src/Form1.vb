@@ -499,10 +499,12 @@ Public Class Form1
         ' default rows.
         My.Computer.Registry.LocalMachine.DeleteSubKey("SOFTWARE\Policies\VMware, Inc.\VMware Blast\Config", False)
         My.Computer.Registry.LocalMachine.CreateSubKey("SOFTWARE\Policies\VMware, Inc.\VMware Blast\Config")
-        ' Thread.Sleep blocks the UI thread for 1700 ms. For that span the button is disabled and
-        ' shows "Resetting", and afterwards its text and state are restored.
+        ' Thread.Sleep blocks the UI thread for 1700 ms, so Refresh paints the button first. For
+        ' that span the button is disabled and shows "Resetting", and afterwards its text and
+        ' state are restored.
         Button1.Text = "Resetting"
         Button1.Enabled = False
+        Button1.Refresh()
         Threading.Thread.Sleep(1700)
         Button1.Text = "Reset Blast"
         Button1.Enabled = True
