@@ -520,10 +520,10 @@ Public Class Form1
     ''' path.
     ''' </summary>
     Private Sub LinkLabel1_LinkClicked_1(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        Dim objForm As New System.Diagnostics.Process
-        objForm.StartInfo.FileName = "https://configtool.example"
-        objForm.StartInfo.UseShellExecute = True
-        objForm.Start()
+        Dim objProcess As New System.Diagnostics.Process
+        objProcess.StartInfo.FileName = "https://configtool.example"
+        objProcess.StartInfo.UseShellExecute = True
+        objProcess.Start()
     End Sub
 
     ''' <summary>
@@ -532,10 +532,10 @@ Public Class Form1
     ''' executable. If the folder does not exist, Start throws.
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Dim objForm As New System.Diagnostics.Process
-        objForm.StartInfo.FileName = "c:\ProgramData\VMware\VMware Blast"
-        objForm.StartInfo.UseShellExecute = True
-        objForm.Start()
+        Dim objProcess As New System.Diagnostics.Process
+        objProcess.StartInfo.FileName = "c:\ProgramData\VMware\VMware Blast"
+        objProcess.StartInfo.UseShellExecute = True
+        objProcess.Start()
 
     End Sub
 
