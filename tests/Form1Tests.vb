@@ -1,6 +1,6 @@
 ''' <summary>
-''' The jobs of ../shared/jobs.md through Form1 as the program creates it, reading results back
-''' from Mono's registry as the program's next load would. Each test starts from an empty policy
+''' What the window does, through Form1 as the program creates it, reading results back from
+''' Mono's registry as the program's next load would. Each test starts from an empty policy
 ''' key, in a registry folder of this run's own.
 ''' </summary>
 Public Class Form1Tests
@@ -90,7 +90,7 @@ Public Class Form1Tests
     End Function
 
     <Fact>
-    Sub Job1_TheExeOpensTheTitledWindowWithItsArt()
+    Sub Start_TheExeOpensTheTitledWindowWithItsArt()
         Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "QuariLor.exe")
         Dim before = TitledWindows()
         Dim start As New ProcessStartInfo("mono", """" & exe & """") With {.UseShellExecute = False}
@@ -112,7 +112,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Sub Job2_StatusIsGreenWhileTheWorkerRunsAndRedWithout()
+    Sub Status_IsGreenWhileTheWorkerRunsAndRedWithout()
         Dim stub = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "VMBlastW")
         Dim worker = Process.Start(New ProcessStartInfo(stub) With {.UseShellExecute = False})
         Try
@@ -130,7 +130,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Sub Job3_ResolutionIsShownOnLoadAndAgainOnTheTimersTick()
+    Sub Resolution_IsShownOnLoadAndAgainOnTheTimersTick()
         Dim form = Shown()
         Dim width = Screen.PrimaryScreen.Bounds.Width.ToString()
         Dim height = Screen.PrimaryScreen.Bounds.Height.ToString()
@@ -142,7 +142,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Sub Job4_LoadSelectsTheStoredRowsAndStates()
+    Sub Load_SelectsTheStoredRowsAndStates()
         Registry.SetValue(PolicyKey, "EncoderMaxFPS", "45")
         Registry.SetValue(PolicyKey, "H264minQP", "21")
         Registry.SetValue(PolicyKey, "EncoderAV1Enabled", "0")
@@ -206,7 +206,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Sub Job5_EachSwitchWritesOneOrZeroAndGatesItsDependentBoxes()
+    Sub Switches_EachWritesOneOrZeroAndGatesItsDependentBoxes()
         Dim form = Shown()
         For i = 0 To 25
             Dim box = Boxes(form)(i Mod 13)
@@ -226,7 +226,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Sub Job6_EachListWritesTheValueOfTheSelectedRow()
+    Sub Lists_EachWritesTheValueOfTheSelectedRow()
         Dim form = Shown()
         For i = 0 To 13
             Assert.Equal(ListValues(i).Length, Lists(form)(i).Items.Count)
@@ -248,7 +248,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Sub Job7_ResetMovesEverythingToItsDefaultAndEmptiesBothKeys()
+    Sub Reset_MovesEverythingToItsDefaultAndEmptiesBothKeys()
         Dim form = Shown()
         For Each list In Lists(form)
             list.SelectedIndex = list.Items.Count - 1
@@ -271,7 +271,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Sub Job8_TransparentModeSetsTheOpacityAndWritesNothing()
+    Sub TransparentMode_SetsTheOpacityAndWritesNothing()
         Dim form = Shown()
         Registry.LocalMachine.DeleteSubKeyTree(PolicyPath, False)
         form.CheckBox12.Checked = True
